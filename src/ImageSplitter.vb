@@ -1,0 +1,318 @@
+Imports System.Math
+Imports System.Drawing.Drawing2D
+
+Public Class ImageSplitter
+
+    Dim masterImage As Bitmap            '  stores unedited users image
+    Dim dividedImage As Bitmap           'image with graphics for dividing tiles
+    Dim previewGraphics As Graphics     ' graphics field for preview window
+    Dim hresolution As Integer
+    Dim vresolution As Integer
+    ''' <summary>
+    ''' Page sizes are in inches, since they are multiplied by dots per inch.
+    ''' </summary>
+    Private pageWidth As Double = 8
+    Private pageHeight As Double = 10
+    Private outputResolution As Integer = 200 '  our default resolution
+    Private currentFile As String
+
+    Public Sub New()
+        MyBase.New()
+        InitializeComponent()
+    End Sub
+
+    <STAThread()> Public Shared Sub Main()
+        Application.Run( New ImageSplitter())
+    End Sub
+
+#Region " Form Functions "
+
+    ''' <summary>
+    ''' End stops the process at once, so form closing events do not run.
+    ''' </summary>
+    Private Sub Quit()
+        End
+
+    End Sub
+
+
+    Private Sub loadFile()
+
+        Dim myResult As DialogResult = OpenSourceFile.ShowDialog()  'open the dialogs
+
+        If myResult = DialogResult.OK Then
+            currentFile = OpenSourceFile.FileName
+            ' Repaints the preview white before the new image is loaded.
+            initGraphics(Nothing, Nothing)
+            masterImage = New Bitmap(OpenSourceFile.FileName) ' Load the file from the openfiledialog into a bitmap
+
+            'set up scroll stuff
+            verticalScroll.LargeChange = CInt(verticalScroll.Maximum / 10)
+            horizontalScroll.LargeChange = CInt(horizontalScroll.Maximum / 10)
+
+            ' A scroll bar's Value only reaches Maximum - LargeChange + 1, so adding LargeChange -
+            ' 1 lets the last Value show the image's bottom edge. The vertical case subtracts the
+            ' bottom bar's height because that bar covers the preview.
+            verticalScroll.Maximum = Max(0, masterImage.Height - 1 + verticalScroll.LargeChange - (Preview.Height - horizontalScroll.Height))
+            horizontalScroll.Maximum = Max(0, masterImage.Width - 1 + horizontalScroll.LargeChange - Preview.Width)
+
+            verticalScroll.SmallChange = CInt(verticalScroll.Maximum / 100)
+            horizontalScroll.SmallChange = CInt(horizontalScroll.Maximum / 100)
+
+            ' Matching the screen DPI makes the point-destination DrawImage calls copy pixels 1:1
+            ' instead of rescaling by physical size.
+            masterImage.SetResolution(hresolution, vresolution)
+
+            redrawDividedImage()
+            displayMasterImage(Nothing, Nothing)
+
+        End If
+
+    End Sub
+
+    Private Sub initGraphics(ByVal sender As Object, ByVal e As EventArgs) Handles Preview.Resize
+        ' A minimized form resizes the preview to height 0, and a zero-sized Bitmap cannot be
+        ' created.
+        If Preview.Height = 0 Then Exit Sub
+        Preview.Image = New Bitmap(Preview.Width, Preview.Height)
+        previewGraphics = Graphics.FromImage(Preview.Image)  ' get graphics object from image array
+        'some initial setup
+        previewGraphics.FillRectangle(Brushes.White, 0, 0, Preview.Width, Preview.Height) 'paint everything white
+        displayMasterImage(Nothing, Nothing)
+    End Sub
+
+    Private Sub redrawDividedImage()
+        ' With no image loaded, setting changes are only stored.
+        If masterImage Is Nothing Then Exit Sub 'don't bother
+
+        ' Lines go on a copy, so masterImage, which tiles are cut from, stays unmarked.
+        dividedImage = New Bitmap(masterImage)
+
+        Dim g As Graphics = Graphics.FromImage(dividedImage)  ' get graphics object from image array
+
+        ' Boundaries fall every pageHeight * outputResolution pixels, for example 10 * 200 = 2000,
+        ' so lines sit at 2000, 4000 and so on, never at 0. The step must round to a positive
+        ' integer.
+        For y As Integer = CInt(pageHeight * outputResolution) To dividedImage.Height Step CInt(pageHeight * outputResolution)
+            ' The white line one pixel below the black one keeps the boundary visible on both dark
+            ' and light areas.
+            g.DrawLine(Pens.White, 0, y + 1, dividedImage.Width, y + 1)
+            g.DrawLine(Pens.Black, 0, y, dividedImage.Width, y)
+
+        Next
+
+        For x As Integer = CInt(pageWidth * outputResolution) To dividedImage.Width Step CInt(pageWidth * outputResolution)
+            g.DrawLine(Pens.White, x + 1, 0, x + 1, dividedImage.Height)
+            g.DrawLine(Pens.Black, x, 0, x, dividedImage.Height)
+
+        Next
+
+    End Sub
+
+    Private Sub displayMasterImage(ByVal sender As Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles horizontalScroll.Scroll, verticalScroll.Scroll
+        If Not dividedImage Is Nothing Then
+            ' The source rectangle starts at the scroll offsets and is clamped to the image size,
+            ' so a small image fills only part of the preview.
+            Dim scrollRectangle As New Rectangle(horizontalScroll.Value, verticalScroll.Value, Min(Preview.Width, masterImage.Width), Min(Preview.Height, masterImage.Height))
+            previewGraphics.DrawImage(dividedImage, 0, 0, scrollRectangle, GraphicsUnit.Pixel)
+        End If
+        Preview.Refresh()
+
+    End Sub
+
+    Private Sub MenuItem13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem13.Click
+        loadFile()
+    End Sub
+
+    Private Sub MenuItem2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem2.Click
+        Quit()
+    End Sub
+
+    Private Sub toolBarButtonHandler(ByVal sender As Object, ByVal e As System.Windows.Forms.ToolBarButtonClickEventArgs)
+        ' Indexes follow the order of Buttons.AddRange in the designer, and index 2 is the
+        ' separator, which does nothing.
+        Select Case ToolBarMain.Buttons.IndexOf(e.Button)
+            Case 0 ' Open button
+                loadFile()
+            Case 1 ' Save button
+                splitImages()
+            Case 2 ' Seperator
+            Case 3 ' resolution button
+                setCustomResolution()
+            Case 4 ' page size button
+                setPageSize()
+        End Select
+    End Sub
+
+    Private Sub ImageSplitter_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        AddHandler ToolBarMain.ButtonClick, AddressOf toolBarButtonHandler
+
+        Dim spareBitmap As New Bitmap(1, 1)   'force a bitmap construction
+        'if we don't do this, then GDI+ hasn't initialized, and the bitmap won't have the proper resolution
+        'now find the resolution of this system
+        hresolution = CInt(spareBitmap.HorizontalResolution)
+        vresolution = CInt(spareBitmap.VerticalResolution)
+
+    End Sub
+
+    Private Sub MenuItem6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem6.Click
+        setResolution(72)
+    End Sub
+
+    Private Sub MenuItem7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem7.Click
+        setResolution(100)
+    End Sub
+
+    Private Sub MenuItem8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem8.Click
+        setResolution(200)
+    End Sub
+
+    Private Sub MenuItem9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem9.Click
+        setResolution(300)
+    End Sub
+
+    Private Sub MenuItem10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem10.Click
+        setResolution(600)
+    End Sub
+
+    Private Sub MenuItem11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem11.Click
+        setResolution(1200)
+    End Sub
+
+    Private Sub MenuItem12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem12.Click
+        setCustomResolution()
+    End Sub
+    Private Sub setResolution(ByVal res As Integer)
+
+        outputResolution = res
+
+        recheckMenu()
+
+        redrawDividedImage()
+        displayMasterImage(Nothing, Nothing)
+    End Sub
+
+    Private Sub recheckMenu()
+
+        MenuItem6.Checked = False
+        MenuItem7.Checked = False
+        MenuItem8.Checked = False
+        MenuItem9.Checked = False
+        MenuItem10.Checked = False
+        MenuItem11.Checked = False
+
+        ' A custom resolution outside this list leaves every preset unchecked.
+        Select Case outputResolution
+            Case 72
+                MenuItem6.Checked = True
+            Case 100
+                MenuItem7.Checked = True
+            Case 200
+                MenuItem8.Checked = True
+            Case 300
+                MenuItem9.Checked = True
+            Case 600
+                MenuItem10.Checked = True
+            Case 1200
+                MenuItem11.Checked = True
+        End Select
+
+    End Sub
+
+    Private Sub setCustomResolution()
+        Dim rsForm As New setResolution(outputResolution)
+        Dim result As DialogResult = rsForm.ShowDialog()
+        If result = Windows.Forms.DialogResult.OK Then
+            setResolution(CInt(rsForm.NewResolution.Text))
+        End If
+    End Sub
+
+    Private Sub setPageSize()
+        Dim psForm As New setPageSize(pageWidth, pageHeight)
+        Dim result As DialogResult = psForm.ShowDialog()
+        If result = Windows.Forms.DialogResult.OK Then
+            setPageDimensions(CDbl(psForm.TextBoxWidth.Text), CDbl(psForm.TextBoxHeight.Text))
+        End If
+
+    End Sub
+
+    Private Sub setPageDimensions(ByVal newWidth As Double, ByVal newHeight As Double)
+        pageWidth = newWidth
+        pageHeight = newHeight
+        redrawDividedImage()
+        displayMasterImage(Nothing, Nothing)
+    End Sub
+
+    Private Sub MenuItem17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem17.Click
+        setCustomResolution()
+    End Sub
+
+    Private Sub MenuItem16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem16.Click
+        setPageSize()
+    End Sub
+
+    Private Sub MenuItem14_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem14.Click
+        splitImages()
+    End Sub
+
+    Private Sub splitImages()
+        'split image by using the current resolution and page dimensions
+
+        If Not System.IO.File.Exists(currentFile) Then Exit Sub
+
+        Dim pixelsPerPage As Integer = CInt(outputResolution * pageWidth)
+        Dim pixelsPerColumn As Integer = CInt(outputResolution * pageHeight)
+
+        ' Ceiling counts a partial edge strip as a full tile. With width 3500 and 8 * 200 = 1600
+        ' pixels per page this gives 3 tiles, the last only 300 wide.
+        Dim bitmapDivisionsWidth As Integer = CInt(Ceiling(masterImage.Width / pixelsPerPage))
+        Dim bitmapDivisionsHeight As Integer = CInt(Ceiling(masterImage.Height / pixelsPerColumn))
+
+        MsgBox("Image Splitter will now create a folder next to your origional image, and fill the folder with the new smaller images.", MsgBoxStyle.OKOnly, Nothing)
+
+        Dim splitFileName As String = currentFile.Split("\"c)(currentFile.Split("\"c).Length - 1)
+        Try
+            Dim strSaveto As String = splitFileName & " - Split"
+
+            ' An existing folder is reused, not cleared.
+            If Not System.IO.Directory.Exists(strSaveto) Then
+                System.IO.Directory.CreateDirectory(strSaveto)
+            End If
+
+            For counter_column As Integer = 0 To bitmapDivisionsHeight - 1
+                For counter_row As Integer = 0 To bitmapDivisionsWidth - 1
+                    ' Clamps the last tile in a row or column to what remains of the image, for
+                    ' example 3500 - 2 * 1600 = 300.
+                    Dim w As Integer = Min(pixelsPerPage, masterImage.Width - counter_row * pixelsPerPage)  'current width of this part of the division
+                    Dim h As Integer = Min(pixelsPerColumn, masterImage.Height - counter_column * pixelsPerColumn)
+                    Dim bitmapDivision As New Bitmap(w, h)
+                    Dim g As Graphics = Graphics.FromImage(bitmapDivision)
+
+                    g.DrawImage(masterImage, 0, 0, New Rectangle(counter_row * pixelsPerPage, counter_column * pixelsPerColumn, w, h), GraphicsUnit.Pixel)
+                    ' Stamping the output DPI on the tile means a printer honouring it prints each
+                    ' full tile at exactly pageWidth by pageHeight.
+                    bitmapDivision.SetResolution(outputResolution, outputResolution)
+                    ' The row number is padded to at least three digits and the column is not,
+                    ' giving names like "row-001-col-2.png".
+                    bitmapDivision.Save(strSaveto & "\row-" & String.Format("{0:###000}", counter_column + 1) & "-col-" & CStr(counter_row + 1) & ".png")
+                    bitmapDivision.Dispose()    'manually free up resources
+                Next
+            Next
+
+
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.OKOnly, Nothing)
+        End Try
+    End Sub
+
+    Private Sub MenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem4.Click
+        Dim dialog As New about()
+        dialog.ShowDialog()
+    End Sub
+
+    Private Sub MenuItem5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem5.Click
+        System.Diagnostics.Process.Start("IExplore.exe", "http://www.vendor.example/products/imagesplitter.php")
+    End Sub
+
+#End Region
+End Class
