@@ -1,0 +1,8 @@
+Public Class about
+
+    Public Sub New()
+        MyBase.New()
+        InitializeComponent()
+    End Sub
+
+End Class
