@@ -51,10 +51,11 @@ Public Class ImageSplitter
             horizontalScroll.LargeChange = CInt(horizontalScroll.Maximum / 10)
 
             ' A scroll bar's Value only reaches Maximum - LargeChange + 1, so adding LargeChange -
-            ' 1 lets the last Value show the image's bottom edge. The vertical case subtracts the
-            ' bottom bar's height because that bar covers the preview.
-            verticalScroll.Maximum = Max(0, masterImage.Height - 1 + verticalScroll.LargeChange - (Preview.Height - horizontalScroll.Height))
-            horizontalScroll.Maximum = Max(0, masterImage.Width - 1 + horizontalScroll.LargeChange - Preview.Width)
+            ' 1 lets the last Value show the image's bottom and right edges. Each case subtracts
+            ' the other bar's size because that bar covers the preview, and the preview's 3D
+            ' border, which shifts the image by its width.
+            verticalScroll.Maximum = Max(0, masterImage.Height - 1 + verticalScroll.LargeChange - (Preview.Height - SystemInformation.Border3DSize.Height - horizontalScroll.Height))
+            horizontalScroll.Maximum = Max(0, masterImage.Width - 1 + horizontalScroll.LargeChange - (Preview.Width - SystemInformation.Border3DSize.Width - verticalScroll.Width))
 
             verticalScroll.SmallChange = CInt(verticalScroll.Maximum / 100)
             horizontalScroll.SmallChange = CInt(horizontalScroll.Maximum / 100)
@@ -147,8 +148,8 @@ Public Class ImageSplitter
     Private Sub ImageSplitter_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         AddHandler ToolBarMain.ButtonClick, AddressOf toolBarButtonHandler
 
-        Dim spareBitmap As New Bitmap(1, 1)   'force a bitmap construction
-        'if we don't do this, then GDI+ hasn't initialized, and the bitmap won't have the proper resolution
+        Dim spareBitmap As New Bitmap(1, 1, CreateGraphics())   'force a bitmap construction
+        'a bitmap made from the form's graphics carries the screen's resolution, where a plain one may report 0
         'now find the resolution of this system
         hresolution = CInt(spareBitmap.HorizontalResolution)
         vresolution = CInt(spareBitmap.VerticalResolution)
@@ -294,7 +295,7 @@ Public Class ImageSplitter
                     bitmapDivision.SetResolution(outputResolution, outputResolution)
                     ' The row number is padded to at least three digits and the column is not,
                     ' giving names like "row-001-col-2.png".
-                    bitmapDivision.Save(strSaveto & "\row-" & String.Format("{0:###000}", counter_column + 1) & "-col-" & CStr(counter_row + 1) & ".png")
+                    bitmapDivision.Save(strSaveto & System.IO.Path.DirectorySeparatorChar & "row-" & String.Format("{0:###000}", counter_column + 1) & "-col-" & CStr(counter_row + 1) & ".png")
                     bitmapDivision.Dispose()    'manually free up resources
                 Next
             Next
