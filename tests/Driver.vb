@@ -66,6 +66,14 @@ Friend Module Driver
         Return Sub(dialog)
                    Dim label As Control = dialog.Controls.Cast(Of Control)().First(Function(c) c.Text = "File name:")
                    dialog.Controls.OfType(Of ComboBox)().First(Function(c) Math.Abs(c.Top - label.Top) < 10).Text = path
+                   ' Mono's dialog makes thumbnails on a thread that holds a lock while it waits for this
+                   ' one, and Open takes that lock: stopping the thread from another one first, while
+                   ' events run, keeps Open from deadlocking.
+                   Dim view As Control = dialog.Controls.Cast(Of Control)().First(Function(c) c.GetType().Name = "MWFFileView")
+                   Dim stopping As Task = Task.Run(Sub() view.GetType().GetMethod("StopThumbnailCreation", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(view, Nothing))
+                   Do Until stopping.Wait(10)
+                       Application.DoEvents()
+                   Loop
                    Accept(dialog)
                End Sub
     End Function
