@@ -271,9 +271,9 @@ Public Class ImageSplitter
 
         MsgBox("Image Splitter will now create a folder next to your origional image, and fill the folder with the new smaller images.", MsgBoxStyle.OKOnly, Nothing)
 
-        Dim splitFileName As String = currentFile.Split("\"c)(currentFile.Split("\"c).Length - 1)
         Try
-            Dim strSaveto As String = splitFileName & " - Split"
+            ' The whole path, so the folder lands beside the image.
+            Dim strSaveto As String = currentFile & " - Split"
 
             ' An existing folder is reused, not cleared.
             If Not System.IO.Directory.Exists(strSaveto) Then

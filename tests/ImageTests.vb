@@ -117,7 +117,10 @@ Public Class ImageTests
 
     <Fact>
     Public Sub SaveCutsTilesAtPageBoundaries()
-        Dim path As String = MakeImage(700, 800)
+        ' A "\" in the name, as in every Windows path, still puts the folder beside the image.
+        Dim made As String = MakeImage(700, 800)
+        Dim path As String = made.Replace("image.png", "scan\1.png")
+        IO.File.Move(made, path)
         Using form As ImageSplitter = StartWithImage(path)
             form.MenuItem6.PerformClick()
             Answer(Accept)
