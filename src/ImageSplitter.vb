@@ -42,11 +42,18 @@ Public Class ImageSplitter
 
         If myResult = DialogResult.OK Then
             currentFile = OpenSourceFile.FileName
-            ' Repaints the preview white before the new image is loaded.
+            ' Drops the old lined copy, so the preview is repainted plain white before the new image
+            ' is loaded.
+            If Not dividedImage Is Nothing Then dividedImage.Dispose()
+            dividedImage = Nothing
             initGraphics(Nothing, Nothing)
+            Dim oldImage As Bitmap = masterImage
             masterImage = New Bitmap(OpenSourceFile.FileName) ' Load the file from the openfiledialog into a bitmap
+            If Not oldImage Is Nothing Then oldImage.Dispose() ' frees the previous image and its file
 
-            'set up scroll stuff
+            'set up scroll stuff: LargeChange is a tenth of the new image, not of the last one's range
+            verticalScroll.Maximum = masterImage.Height
+            horizontalScroll.Maximum = masterImage.Width
             verticalScroll.LargeChange = CInt(verticalScroll.Maximum / 10)
             horizontalScroll.LargeChange = CInt(horizontalScroll.Maximum / 10)
 
@@ -75,6 +82,8 @@ Public Class ImageSplitter
         ' A minimized form resizes the preview to height 0, and a zero-sized Bitmap cannot be
         ' created.
         If Preview.Height = 0 Then Exit Sub
+        If Not previewGraphics Is Nothing Then previewGraphics.Dispose()
+        If Not Preview.Image Is Nothing Then Preview.Image.Dispose()
         Preview.Image = New Bitmap(Preview.Width, Preview.Height)
         previewGraphics = Graphics.FromImage(Preview.Image)  ' get graphics object from image array
         'some initial setup
@@ -87,6 +96,7 @@ Public Class ImageSplitter
         If masterImage Is Nothing Then Exit Sub 'don't bother
 
         ' Lines go on a copy, so masterImage, which tiles are cut from, stays unmarked.
+        If Not dividedImage Is Nothing Then dividedImage.Dispose()
         dividedImage = New Bitmap(masterImage)
 
         Dim g As Graphics = Graphics.FromImage(dividedImage)  ' get graphics object from image array
@@ -107,6 +117,7 @@ Public Class ImageSplitter
             g.DrawLine(Pens.Black, x, 0, x, dividedImage.Height)
 
         Next
+        g.Dispose()
 
     End Sub
 
@@ -290,6 +301,7 @@ Public Class ImageSplitter
                     Dim g As Graphics = Graphics.FromImage(bitmapDivision)
 
                     g.DrawImage(masterImage, 0, 0, New Rectangle(counter_row * pixelsPerPage, counter_column * pixelsPerColumn, w, h), GraphicsUnit.Pixel)
+                    g.Dispose()
                     ' Stamping the output DPI on the tile means a printer honouring it prints each
                     ' full tile at exactly pageWidth by pageHeight.
                     bitmapDivision.SetResolution(outputResolution, outputResolution)

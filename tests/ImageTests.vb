@@ -15,6 +15,10 @@ Public Class ImageTests
             Assert.Equal({Black, White, Pixel(1602, 10)}, {Preview(form, 1600, 10), Preview(form, 1601, 10), Preview(form, 1602, 10)})
             Assert.Equal({Black, White, Pixel(10, 2002)}, {Preview(form, 10, 2000), Preview(form, 10, 2001), Preview(form, 10, 2002)})
             Assert.Equal(White, Preview(form, 1750, 10))
+            ' A smaller image opened next leaves the rest of the preview white, not the old image.
+            Answer(ChooseFile(MakeImage(100, 100)))
+            ClickToolbar(form, 0)
+            Assert.Equal({White, White}, {Preview(form, 100, 10), Preview(form, 10, 100)})
         End Using
     End Sub
 
