@@ -15,11 +15,11 @@ Partial Class ImageSplitter
 
     Friend WithEvents OpenSourceFile As System.Windows.Forms.OpenFileDialog
     Friend WithEvents MainMenu1 As System.Windows.Forms.MainMenu
-    Friend WithEvents MenuItem1 As System.Windows.Forms.MenuItem
-    Friend WithEvents MenuItem2 As System.Windows.Forms.MenuItem
-    Friend WithEvents MenuItem3 As System.Windows.Forms.MenuItem
-    Friend WithEvents MenuItem4 As System.Windows.Forms.MenuItem
-    Friend WithEvents MenuItem5 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItemFile As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItemExit As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItemHelp As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItemAbout As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItemHomepage As System.Windows.Forms.MenuItem
     Friend WithEvents ToolBarMain As System.Windows.Forms.ToolBar
     Friend WithEvents ToolBarButtonOpen As System.Windows.Forms.ToolBarButton
     Friend WithEvents ImageListToolbar As System.Windows.Forms.ImageList
@@ -29,49 +29,49 @@ Partial Class ImageSplitter
     Friend WithEvents horizontalScroll As System.Windows.Forms.HScrollBar
     Friend WithEvents Preview As System.Windows.Forms.PictureBox
     Friend WithEvents ToolBarButtonResolution As System.Windows.Forms.ToolBarButton
-    Friend WithEvents MenuItem17 As System.Windows.Forms.MenuItem
-    Friend WithEvents MenuItem16 As System.Windows.Forms.MenuItem
-    Friend WithEvents MenuItem15 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItemResolution As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItemPageSize As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItemSettings As System.Windows.Forms.MenuItem
     Friend WithEvents ToolBarButtonPageSize As System.Windows.Forms.ToolBarButton
     Friend WithEvents ContextMenuResolution As System.Windows.Forms.ContextMenu
-    Friend WithEvents MenuItem6 As System.Windows.Forms.MenuItem
-    Friend WithEvents MenuItem7 As System.Windows.Forms.MenuItem
-    Friend WithEvents MenuItem14 As System.Windows.Forms.MenuItem
-    Friend WithEvents MenuItem8 As System.Windows.Forms.MenuItem
-    Friend WithEvents MenuItem9 As System.Windows.Forms.MenuItem
-    Friend WithEvents MenuItem10 As System.Windows.Forms.MenuItem
-    Friend WithEvents MenuItem13 As System.Windows.Forms.MenuItem
-    Friend WithEvents MenuItem11 As System.Windows.Forms.MenuItem
-    Friend WithEvents MenuItem12 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem72Dpi As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem100Dpi As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItemSave As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem200Dpi As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem300Dpi As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem600Dpi As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItemOpen As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem1200Dpi As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItemCustomResolution As System.Windows.Forms.MenuItem
 
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container
         Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(ImageSplitter))
         Me.OpenSourceFile = New System.Windows.Forms.OpenFileDialog
         Me.MainMenu1 = New System.Windows.Forms.MainMenu
-        Me.MenuItem1 = New System.Windows.Forms.MenuItem
-        Me.MenuItem13 = New System.Windows.Forms.MenuItem
-        Me.MenuItem14 = New System.Windows.Forms.MenuItem
-        Me.MenuItem2 = New System.Windows.Forms.MenuItem
-        Me.MenuItem15 = New System.Windows.Forms.MenuItem
-        Me.MenuItem17 = New System.Windows.Forms.MenuItem
-        Me.MenuItem16 = New System.Windows.Forms.MenuItem
-        Me.MenuItem3 = New System.Windows.Forms.MenuItem
-        Me.MenuItem5 = New System.Windows.Forms.MenuItem
-        Me.MenuItem4 = New System.Windows.Forms.MenuItem
+        Me.MenuItemFile = New System.Windows.Forms.MenuItem
+        Me.MenuItemOpen = New System.Windows.Forms.MenuItem
+        Me.MenuItemSave = New System.Windows.Forms.MenuItem
+        Me.MenuItemExit = New System.Windows.Forms.MenuItem
+        Me.MenuItemSettings = New System.Windows.Forms.MenuItem
+        Me.MenuItemResolution = New System.Windows.Forms.MenuItem
+        Me.MenuItemPageSize = New System.Windows.Forms.MenuItem
+        Me.MenuItemHelp = New System.Windows.Forms.MenuItem
+        Me.MenuItemHomepage = New System.Windows.Forms.MenuItem
+        Me.MenuItemAbout = New System.Windows.Forms.MenuItem
         Me.ToolBarMain = New System.Windows.Forms.ToolBar
         Me.ToolBarButtonOpen = New System.Windows.Forms.ToolBarButton
         Me.ToolBarButtonSave = New System.Windows.Forms.ToolBarButton
         Me.Seperator1 = New System.Windows.Forms.ToolBarButton
         Me.ToolBarButtonResolution = New System.Windows.Forms.ToolBarButton
         Me.ContextMenuResolution = New System.Windows.Forms.ContextMenu
-        Me.MenuItem6 = New System.Windows.Forms.MenuItem
-        Me.MenuItem7 = New System.Windows.Forms.MenuItem
-        Me.MenuItem8 = New System.Windows.Forms.MenuItem
-        Me.MenuItem9 = New System.Windows.Forms.MenuItem
-        Me.MenuItem10 = New System.Windows.Forms.MenuItem
-        Me.MenuItem11 = New System.Windows.Forms.MenuItem
-        Me.MenuItem12 = New System.Windows.Forms.MenuItem
+        Me.MenuItem72Dpi = New System.Windows.Forms.MenuItem
+        Me.MenuItem100Dpi = New System.Windows.Forms.MenuItem
+        Me.MenuItem200Dpi = New System.Windows.Forms.MenuItem
+        Me.MenuItem300Dpi = New System.Windows.Forms.MenuItem
+        Me.MenuItem600Dpi = New System.Windows.Forms.MenuItem
+        Me.MenuItem1200Dpi = New System.Windows.Forms.MenuItem
+        Me.MenuItemCustomResolution = New System.Windows.Forms.MenuItem
         Me.ToolBarButtonPageSize = New System.Windows.Forms.ToolBarButton
         Me.ImageListToolbar = New System.Windows.Forms.ImageList(Me.components)
         Me.Preview = New System.Windows.Forms.PictureBox
@@ -81,60 +81,60 @@ Partial Class ImageSplitter
         '
         'MainMenu1
         '
-        Me.MainMenu1.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.MenuItem1, Me.MenuItem15, Me.MenuItem3})
+        Me.MainMenu1.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.MenuItemFile, Me.MenuItemSettings, Me.MenuItemHelp})
         '
-        'MenuItem1
+        'MenuItemFile
         '
-        Me.MenuItem1.Index = 0
-        Me.MenuItem1.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.MenuItem13, Me.MenuItem14, Me.MenuItem2})
-        Me.MenuItem1.Text = "&File"
+        Me.MenuItemFile.Index = 0
+        Me.MenuItemFile.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.MenuItemOpen, Me.MenuItemSave, Me.MenuItemExit})
+        Me.MenuItemFile.Text = "&File"
         '
-        'MenuItem13
+        'MenuItemOpen
         '
-        Me.MenuItem13.Index = 0
-        Me.MenuItem13.Text = "&Open Image..."
+        Me.MenuItemOpen.Index = 0
+        Me.MenuItemOpen.Text = "&Open Image..."
         '
-        'MenuItem14
+        'MenuItemSave
         '
-        Me.MenuItem14.Index = 1
-        Me.MenuItem14.Text = "&Save Images..."
+        Me.MenuItemSave.Index = 1
+        Me.MenuItemSave.Text = "&Save Images..."
         '
-        'MenuItem2
+        'MenuItemExit
         '
-        Me.MenuItem2.Index = 2
-        Me.MenuItem2.Text = "E&xit"
+        Me.MenuItemExit.Index = 2
+        Me.MenuItemExit.Text = "E&xit"
         '
-        'MenuItem15
+        'MenuItemSettings
         '
-        Me.MenuItem15.Index = 1
-        Me.MenuItem15.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.MenuItem17, Me.MenuItem16})
-        Me.MenuItem15.Text = "&Settings"
+        Me.MenuItemSettings.Index = 1
+        Me.MenuItemSettings.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.MenuItemResolution, Me.MenuItemPageSize})
+        Me.MenuItemSettings.Text = "&Settings"
         '
-        'MenuItem17
+        'MenuItemResolution
         '
-        Me.MenuItem17.Index = 0
-        Me.MenuItem17.Text = "&Resolution..."
+        Me.MenuItemResolution.Index = 0
+        Me.MenuItemResolution.Text = "&Resolution..."
         '
-        'MenuItem16
+        'MenuItemPageSize
         '
-        Me.MenuItem16.Index = 1
-        Me.MenuItem16.Text = "&Page Size..."
+        Me.MenuItemPageSize.Index = 1
+        Me.MenuItemPageSize.Text = "&Page Size..."
         '
-        'MenuItem3
+        'MenuItemHelp
         '
-        Me.MenuItem3.Index = 2
-        Me.MenuItem3.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.MenuItem5, Me.MenuItem4})
-        Me.MenuItem3.Text = "&Help"
+        Me.MenuItemHelp.Index = 2
+        Me.MenuItemHelp.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.MenuItemHomepage, Me.MenuItemAbout})
+        Me.MenuItemHelp.Text = "&Help"
         '
-        'MenuItem5
+        'MenuItemHomepage
         '
-        Me.MenuItem5.Index = 0
-        Me.MenuItem5.Text = "&Image Splitter Homepage"
+        Me.MenuItemHomepage.Index = 0
+        Me.MenuItemHomepage.Text = "&Image Splitter Homepage"
         '
-        'MenuItem4
+        'MenuItemAbout
         '
-        Me.MenuItem4.Index = 1
-        Me.MenuItem4.Text = "&About..."
+        Me.MenuItemAbout.Index = 1
+        Me.MenuItemAbout.Text = "&About..."
         '
         'ToolBarMain
         '
@@ -172,49 +172,49 @@ Partial Class ImageSplitter
         '
         'ContextMenuResolution
         '
-        Me.ContextMenuResolution.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.MenuItem6, Me.MenuItem7, Me.MenuItem8, Me.MenuItem9, Me.MenuItem10, Me.MenuItem11, Me.MenuItem12})
+        Me.ContextMenuResolution.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.MenuItem72Dpi, Me.MenuItem100Dpi, Me.MenuItem200Dpi, Me.MenuItem300Dpi, Me.MenuItem600Dpi, Me.MenuItem1200Dpi, Me.MenuItemCustomResolution})
         '
-        'MenuItem6
+        'MenuItem72Dpi
         '
-        Me.MenuItem6.Index = 0
-        Me.MenuItem6.RadioCheck = True
-        Me.MenuItem6.Text = "72 DPI"
+        Me.MenuItem72Dpi.Index = 0
+        Me.MenuItem72Dpi.RadioCheck = True
+        Me.MenuItem72Dpi.Text = "72 DPI"
         '
-        'MenuItem7
+        'MenuItem100Dpi
         '
-        Me.MenuItem7.Index = 1
-        Me.MenuItem7.RadioCheck = True
-        Me.MenuItem7.Text = "100 DPI"
+        Me.MenuItem100Dpi.Index = 1
+        Me.MenuItem100Dpi.RadioCheck = True
+        Me.MenuItem100Dpi.Text = "100 DPI"
         '
-        'MenuItem8
+        'MenuItem200Dpi
         '
-        Me.MenuItem8.Checked = True
-        Me.MenuItem8.Index = 2
-        Me.MenuItem8.RadioCheck = True
-        Me.MenuItem8.Text = "200 DPI"
+        Me.MenuItem200Dpi.Checked = True
+        Me.MenuItem200Dpi.Index = 2
+        Me.MenuItem200Dpi.RadioCheck = True
+        Me.MenuItem200Dpi.Text = "200 DPI"
         '
-        'MenuItem9
+        'MenuItem300Dpi
         '
-        Me.MenuItem9.Index = 3
-        Me.MenuItem9.RadioCheck = True
-        Me.MenuItem9.Text = "300 DPI"
+        Me.MenuItem300Dpi.Index = 3
+        Me.MenuItem300Dpi.RadioCheck = True
+        Me.MenuItem300Dpi.Text = "300 DPI"
         '
-        'MenuItem10
+        'MenuItem600Dpi
         '
-        Me.MenuItem10.Index = 4
-        Me.MenuItem10.RadioCheck = True
-        Me.MenuItem10.Text = "600 DPI"
+        Me.MenuItem600Dpi.Index = 4
+        Me.MenuItem600Dpi.RadioCheck = True
+        Me.MenuItem600Dpi.Text = "600 DPI"
         '
-        'MenuItem11
+        'MenuItem1200Dpi
         '
-        Me.MenuItem11.Index = 5
-        Me.MenuItem11.RadioCheck = True
-        Me.MenuItem11.Text = "1200 DPI"
+        Me.MenuItem1200Dpi.Index = 5
+        Me.MenuItem1200Dpi.RadioCheck = True
+        Me.MenuItem1200Dpi.Text = "1200 DPI"
         '
-        'MenuItem12
+        'MenuItemCustomResolution
         '
-        Me.MenuItem12.Index = 6
-        Me.MenuItem12.Text = "Custom..."
+        Me.MenuItemCustomResolution.Index = 6
+        Me.MenuItemCustomResolution.Text = "Custom..."
         '
         'ToolBarButtonPageSize
         '

@@ -132,11 +132,11 @@ Public Class ImageSplitter
 
     End Sub
 
-    Private Sub MenuItem13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem13.Click
+    Private Sub MenuItemOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItemOpen.Click
         loadFile()
     End Sub
 
-    Private Sub MenuItem2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem2.Click
+    Private Sub MenuItemExit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemExit.Click
         Quit()
     End Sub
 
@@ -167,31 +167,31 @@ Public Class ImageSplitter
 
     End Sub
 
-    Private Sub MenuItem6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem6.Click
+    Private Sub MenuItem72Dpi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem72Dpi.Click
         setResolution(72)
     End Sub
 
-    Private Sub MenuItem7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem7.Click
+    Private Sub MenuItem100Dpi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem100Dpi.Click
         setResolution(100)
     End Sub
 
-    Private Sub MenuItem8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem8.Click
+    Private Sub MenuItem200Dpi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem200Dpi.Click
         setResolution(200)
     End Sub
 
-    Private Sub MenuItem9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem9.Click
+    Private Sub MenuItem300Dpi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem300Dpi.Click
         setResolution(300)
     End Sub
 
-    Private Sub MenuItem10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem10.Click
+    Private Sub MenuItem600Dpi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem600Dpi.Click
         setResolution(600)
     End Sub
 
-    Private Sub MenuItem11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem11.Click
+    Private Sub MenuItem1200Dpi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem1200Dpi.Click
         setResolution(1200)
     End Sub
 
-    Private Sub MenuItem12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem12.Click
+    Private Sub MenuItemCustomResolution_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItemCustomResolution.Click
         setCustomResolution()
     End Sub
     Private Sub setResolution(ByVal res As Integer)
@@ -206,27 +206,27 @@ Public Class ImageSplitter
 
     Private Sub recheckMenu()
 
-        MenuItem6.Checked = False
-        MenuItem7.Checked = False
-        MenuItem8.Checked = False
-        MenuItem9.Checked = False
-        MenuItem10.Checked = False
-        MenuItem11.Checked = False
+        MenuItem72Dpi.Checked = False
+        MenuItem100Dpi.Checked = False
+        MenuItem200Dpi.Checked = False
+        MenuItem300Dpi.Checked = False
+        MenuItem600Dpi.Checked = False
+        MenuItem1200Dpi.Checked = False
 
         ' A custom resolution outside this list leaves every preset unchecked.
         Select Case outputResolution
             Case 72
-                MenuItem6.Checked = True
+                MenuItem72Dpi.Checked = True
             Case 100
-                MenuItem7.Checked = True
+                MenuItem100Dpi.Checked = True
             Case 200
-                MenuItem8.Checked = True
+                MenuItem200Dpi.Checked = True
             Case 300
-                MenuItem9.Checked = True
+                MenuItem300Dpi.Checked = True
             Case 600
-                MenuItem10.Checked = True
+                MenuItem600Dpi.Checked = True
             Case 1200
-                MenuItem11.Checked = True
+                MenuItem1200Dpi.Checked = True
         End Select
 
     End Sub
@@ -255,15 +255,15 @@ Public Class ImageSplitter
         displayMasterImage(Nothing, Nothing)
     End Sub
 
-    Private Sub MenuItem17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem17.Click
+    Private Sub MenuItemResolution_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItemResolution.Click
         setCustomResolution()
     End Sub
 
-    Private Sub MenuItem16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem16.Click
+    Private Sub MenuItemPageSize_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItemPageSize.Click
         setPageSize()
     End Sub
 
-    Private Sub MenuItem14_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem14.Click
+    Private Sub MenuItemSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemSave.Click
         splitImages()
     End Sub
 
@@ -318,12 +318,12 @@ Public Class ImageSplitter
         End Try
     End Sub
 
-    Private Sub MenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem4.Click
+    Private Sub MenuItemAbout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItemAbout.Click
         Dim dialog As New about()
         dialog.ShowDialog()
     End Sub
 
-    Private Sub MenuItem5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem5.Click
+    Private Sub MenuItemHomepage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItemHomepage.Click
         System.Diagnostics.Process.Start("IExplore.exe", "http://www.vendor.example/products/imagesplitter.php")
     End Sub
 

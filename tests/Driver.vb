@@ -19,7 +19,7 @@ Friend Module Driver
     Friend Function StartWithImage(ByVal path As String) As ImageSplitter
         Dim form As ImageSplitter = StartForm()
         Answer(ChooseFile(path))
-        form.MenuItem13.PerformClick()
+        form.MenuItemOpen.PerformClick()
         Return form
     End Function
 

@@ -8,7 +8,7 @@ Public Class HelpTests
                        shown = dialog.Name & ": " & dialog.Controls("LabelName").Text
                        Accept(dialog)
                    End Sub)
-            form.MenuItem4.PerformClick()
+            form.MenuItemAbout.PerformClick()
             Assert.Equal("about: Image Splitter", shown)
         End Using
     End Sub

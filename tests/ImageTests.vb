@@ -57,8 +57,8 @@ Public Class ImageTests
     <Fact>
     Public Sub PresetResolutionChecksItAloneAndRedrawsLines()
         Using form As ImageSplitter = StartWithImage(MakeImage(700, 200))
-            form.MenuItem6.PerformClick()
-            Assert.Equal({True, False, False, False, False, False}, {form.MenuItem6.Checked, form.MenuItem7.Checked, form.MenuItem8.Checked, form.MenuItem9.Checked, form.MenuItem10.Checked, form.MenuItem11.Checked})
+            form.MenuItem72Dpi.PerformClick()
+            Assert.Equal({True, False, False, False, False, False}, {form.MenuItem72Dpi.Checked, form.MenuItem100Dpi.Checked, form.MenuItem200Dpi.Checked, form.MenuItem300Dpi.Checked, form.MenuItem600Dpi.Checked, form.MenuItem1200Dpi.Checked})
             Assert.Equal({Black, White}, {Preview(form, 576, 10), Preview(form, 577, 10)})
         End Using
     End Sub
@@ -71,7 +71,7 @@ Public Class ImageTests
                        shown = dialog.Controls("NewResolution").Text
                        Enter("NewResolution", "50")(dialog)
                    End Sub)
-            form.MenuItem17.PerformClick()
+            form.MenuItemResolution.PerformClick()
             Assert.Equal("200", shown)
             Assert.False(form.ContextMenuResolution.MenuItems.Cast(Of MenuItem)().Any(Function(item) item.Checked))
             Assert.Equal({Black, White}, {Preview(form, 400, 10), Preview(form, 401, 10)})
@@ -80,7 +80,7 @@ Public Class ImageTests
                        Cancel(dialog)
                    End Sub)
             ClickToolbar(form, 3)
-            Assert.False(form.MenuItem7.Checked)
+            Assert.False(form.MenuItem100Dpi.Checked)
             Assert.Equal(Black, Preview(form, 400, 10))
         End Using
     End Sub
@@ -90,9 +90,9 @@ Public Class ImageTests
         Using form As ImageSplitter = StartForm()
             ' Each refused entry brings a message and leaves the dialog open for the next step.
             Dim pending As Queue(Of Action(Of Form)) = Answer(Enter("NewResolution", ""), Accept, Enter("NewResolution", "0"), Accept, Cancel)
-            form.MenuItem12.PerformClick()
+            form.MenuItemCustomResolution.PerformClick()
             Assert.Empty(pending)
-            Assert.True(form.MenuItem8.Checked)
+            Assert.True(form.MenuItem200Dpi.Checked)
         End Using
     End Sub
 
@@ -113,7 +113,7 @@ Public Class ImageTests
                                                                   dialog.Controls("TextBoxWidth").Text = "1"
                                                                   Enter("TextBoxHeight", "-2")(dialog)
                                                               End Sub, Accept, Cancel)
-            form.MenuItem16.PerformClick()
+            form.MenuItemPageSize.PerformClick()
             Assert.Empty(pending)
             Assert.Equal({Black, Pixel(200, 50)}, {Preview(form, 300, 50), Preview(form, 200, 50)})
         End Using
@@ -126,9 +126,9 @@ Public Class ImageTests
         Dim path As String = made.Replace("image.png", "scan\1.png")
         IO.File.Move(made, path)
         Using form As ImageSplitter = StartWithImage(path)
-            form.MenuItem6.PerformClick()
+            form.MenuItem72Dpi.PerformClick()
             Answer(Accept)
-            form.MenuItem14.PerformClick()
+            form.MenuItemSave.PerformClick()
         End Using
         Dim folder As String = path & " - Split"
         Assert.Equal({"row-001-col-1.png", "row-001-col-2.png", "row-002-col-1.png", "row-002-col-2.png"}, IO.Directory.GetFiles(folder).Select(Function(file) IO.Path.GetFileName(file)).OrderBy(Function(name) name))
