@@ -272,13 +272,13 @@ Public Class ImageSplitter
 
         If Not System.IO.File.Exists(currentFile) Then Exit Sub
 
-        Dim pixelsPerPage As Integer = CInt(outputResolution * pageWidth)
-        Dim pixelsPerColumn As Integer = CInt(outputResolution * pageHeight)
+        Dim pageWidthPixels As Integer = CInt(outputResolution * pageWidth)
+        Dim pageHeightPixels As Integer = CInt(outputResolution * pageHeight)
 
         ' Ceiling counts a partial edge strip as a full tile. With width 3500 and 8 * 200 = 1600
         ' pixels per page this gives 3 tiles, the last only 300 wide.
-        Dim bitmapDivisionsWidth As Integer = CInt(Ceiling(masterImage.Width / pixelsPerPage))
-        Dim bitmapDivisionsHeight As Integer = CInt(Ceiling(masterImage.Height / pixelsPerColumn))
+        Dim bitmapDivisionsWidth As Integer = CInt(Ceiling(masterImage.Width / pageWidthPixels))
+        Dim bitmapDivisionsHeight As Integer = CInt(Ceiling(masterImage.Height / pageHeightPixels))
 
         MsgBox("Image Splitter will now create a folder next to your origional image, and fill the folder with the new smaller images.", MsgBoxStyle.OKOnly, Nothing)
 
@@ -291,23 +291,23 @@ Public Class ImageSplitter
                 System.IO.Directory.CreateDirectory(strSaveto)
             End If
 
-            For counter_column As Integer = 0 To bitmapDivisionsHeight - 1
-                For counter_row As Integer = 0 To bitmapDivisionsWidth - 1
+            For counter_row As Integer = 0 To bitmapDivisionsHeight - 1
+                For counter_column As Integer = 0 To bitmapDivisionsWidth - 1
                     ' Clamps the last tile in a row or column to what remains of the image, for
                     ' example 3500 - 2 * 1600 = 300.
-                    Dim w As Integer = Min(pixelsPerPage, masterImage.Width - counter_row * pixelsPerPage)  'current width of this part of the division
-                    Dim h As Integer = Min(pixelsPerColumn, masterImage.Height - counter_column * pixelsPerColumn)
+                    Dim w As Integer = Min(pageWidthPixels, masterImage.Width - counter_column * pageWidthPixels)  'current width of this part of the division
+                    Dim h As Integer = Min(pageHeightPixels, masterImage.Height - counter_row * pageHeightPixels)
                     Dim bitmapDivision As New Bitmap(w, h)
                     Dim g As Graphics = Graphics.FromImage(bitmapDivision)
 
-                    g.DrawImage(masterImage, 0, 0, New Rectangle(counter_row * pixelsPerPage, counter_column * pixelsPerColumn, w, h), GraphicsUnit.Pixel)
+                    g.DrawImage(masterImage, 0, 0, New Rectangle(counter_column * pageWidthPixels, counter_row * pageHeightPixels, w, h), GraphicsUnit.Pixel)
                     g.Dispose()
                     ' Stamping the output DPI on the tile means a printer honouring it prints each
                     ' full tile at exactly pageWidth by pageHeight.
                     bitmapDivision.SetResolution(outputResolution, outputResolution)
                     ' The row number is padded to at least three digits and the column is not,
                     ' giving names like "row-001-col-2.png".
-                    bitmapDivision.Save(strSaveto & System.IO.Path.DirectorySeparatorChar & "row-" & String.Format("{0:###000}", counter_column + 1) & "-col-" & CStr(counter_row + 1) & ".png")
+                    bitmapDivision.Save(strSaveto & System.IO.Path.DirectorySeparatorChar & "row-" & String.Format("{0:###000}", counter_row + 1) & "-col-" & CStr(counter_column + 1) & ".png")
                     bitmapDivision.Dispose()    'manually free up resources
                 Next
             Next
