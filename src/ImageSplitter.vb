@@ -38,9 +38,7 @@ Public Class ImageSplitter
 
     Private Sub loadFile()
 
-        Dim myResult As DialogResult = OpenSourceFile.ShowDialog()  'open the dialogs
-
-        If myResult = DialogResult.OK Then
+        If OpenSourceFile.ShowDialog() = DialogResult.OK Then  'open the dialogs
             currentFile = OpenSourceFile.FileName
             ' Drops the old lined copy, so the preview is repainted plain white before the new image
             ' is loaded.
@@ -233,16 +231,14 @@ Public Class ImageSplitter
 
     Private Sub setCustomResolution()
         Dim rsForm As New setResolution(outputResolution)
-        Dim result As DialogResult = rsForm.ShowDialog()
-        If result = Windows.Forms.DialogResult.OK Then
+        If rsForm.ShowDialog() = Windows.Forms.DialogResult.OK Then
             setResolution(CInt(rsForm.NewResolution.Text))
         End If
     End Sub
 
     Private Sub setPageSize()
         Dim psForm As New setPageSize(pageWidth, pageHeight)
-        Dim result As DialogResult = psForm.ShowDialog()
-        If result = Windows.Forms.DialogResult.OK Then
+        If psForm.ShowDialog() = Windows.Forms.DialogResult.OK Then
             setPageDimensions(CDbl(psForm.TextBoxWidth.Text), CDbl(psForm.TextBoxHeight.Text))
         End If
 
